@@ -152,7 +152,7 @@ Public Class Form1
                         ElseIf Not l = "" And l.Contains(":\") Then
 
                             ' This assignment raises TextBox1_TextChanged, which stops Timer3 and
-                            ' resets county2. Timer3 is started after it so that it stays running.
+                            ' resets county2; county2 is set from c below, so the list goes on.
                             TextBox1.Text = l
 
 
@@ -166,7 +166,7 @@ Public Class Form1
                             floater.setHeight = floater.setHeight * -1
 
                         End If
-                        county2 = county2 + 1
+                        county2 = c + 1
 
 
                         Exit Do
