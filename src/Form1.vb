@@ -361,9 +361,10 @@ Public Class Form1
 
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        ColorDialog1.ShowDialog()
-        floater.BackColor = ColorDialog1.Color
-        My.Settings.bgcol = ColorDialog1.Color
+        If ColorDialog1.ShowDialog() = DialogResult.OK Then
+            floater.BackColor = ColorDialog1.Color
+            My.Settings.bgcol = ColorDialog1.Color
+        End If
     End Sub
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click

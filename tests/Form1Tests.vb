@@ -106,6 +106,33 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
+    Sub BgColourSetsAndSavesThePickedColourAndCancelKeepsIt()
+        UI.Run(Sub()
+                   Start()
+                   Dim answer As DialogResult
+                   Dim closer As New Timer With {.Interval = 100}
+                   AddHandler closer.Tick, Sub()
+                                               Dim dialog = Form.ActiveForm
+                                               If dialog Is Nothing OrElse dialog Is Forms.Form1 Then Return
+                                               closer.Stop()
+                                               dialog.DialogResult = answer
+                                           End Sub
+                   answer = DialogResult.OK
+                   Forms.Form1.ColorDialog1.Color = Drawing.Color.Red
+                   closer.Start()
+                   Forms.Form1.Button2.PerformClick()
+                   Assert.Equal(Drawing.Color.Red, Forms.floater.BackColor)
+                   Assert.Equal(Drawing.Color.Red, learnr.My.Settings.bgcol)
+                   answer = DialogResult.Cancel
+                   Forms.Form1.ColorDialog1.Color = Drawing.Color.Blue
+                   closer.Start()
+                   Forms.Form1.Button2.PerformClick()
+                   Assert.Equal(Drawing.Color.Red, Forms.floater.BackColor)
+                   Assert.Equal(Drawing.Color.Red, learnr.My.Settings.bgcol)
+               End Sub)
+    End Sub
+
+    <Fact>
     Sub MinimisedAtStartTheOptionsWindowIsHidden()
         UI.Run(Sub()
                    Start(Sub() learnr.My.Settings.setchkbox1 = True)
