@@ -42,13 +42,14 @@ Public Class FloaterTests
     <Fact>
     Sub ListEditorSavesTheListAndShowsItAgain()
         UI.Run(Sub()
+                   Dim listText = "http://localhost/" + vbCrLf + "C:\notes.txt"
                    Forms.Multifiles.Show()
-                   Forms.Multifiles.TextBox1.Text = "http://localhost/" + vbCrLf + "C:\notes.txt"
+                   Forms.Multifiles.TextBox1.Text = listText
                    Forms.Multifiles.Button1.PerformClick()
                    Forms.Multifiles.Close()
-                   Assert.Equal("http://localhost/" + vbCrLf + "C:\notes.txt", File.ReadAllText(My.Computer.FileSystem.SpecialDirectories.MyDocuments + "/learnyfiles.txt"))
+                   Assert.Equal(listText, File.ReadAllText(My.Computer.FileSystem.SpecialDirectories.MyDocuments + "/learnyfiles.txt"))
                    Forms.Multifiles.Show()
-                   Assert.Equal("http://localhost/" + vbCrLf + "C:\notes.txt", Forms.Multifiles.TextBox1.Text)
+                   Assert.Equal(listText, Forms.Multifiles.TextBox1.Text)
                    Forms.Multifiles.Close()
                End Sub)
     End Sub

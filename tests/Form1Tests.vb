@@ -109,26 +109,23 @@ Public Class Form1Tests
     Sub BgColourSetsAndSavesThePickedColourAndCancelKeepsIt()
         UI.Run(Sub()
                    Start()
-                   Dim answer As DialogResult
-                   Dim closer As New Timer With {.Interval = 100}
-                   AddHandler closer.Tick, Sub()
-                                               Dim dialog = Form.ActiveForm
-                                               If dialog Is Nothing OrElse dialog Is Forms.Form1 Then Return
-                                               closer.Stop()
-                                               dialog.DialogResult = answer
-                                           End Sub
-                   answer = DialogResult.OK
-                   Forms.Form1.ColorDialog1.Color = Drawing.Color.Red
-                   closer.Start()
-                   Forms.Form1.Button2.PerformClick()
-                   Assert.Equal(Drawing.Color.Red, Forms.floater.BackColor)
-                   Assert.Equal(Drawing.Color.Red, learnr.My.Settings.bgcol)
-                   answer = DialogResult.Cancel
-                   Forms.Form1.ColorDialog1.Color = Drawing.Color.Blue
-                   closer.Start()
-                   Forms.Form1.Button2.PerformClick()
-                   Assert.Equal(Drawing.Color.Red, Forms.floater.BackColor)
-                   Assert.Equal(Drawing.Color.Red, learnr.My.Settings.bgcol)
+                   ' Opens BG Colour on the given colour, ends the dialog with the given answer, and checks that
+                   ' the floater and the setting are then red: picked, or kept from before.
+                   Dim pick = Sub(colour As Drawing.Color, answer As DialogResult)
+                                  Dim closer As New Timer With {.Interval = 100, .Enabled = True}
+                                  AddHandler closer.Tick, Sub()
+                                                              Dim dialog = Form.ActiveForm
+                                                              If dialog Is Nothing OrElse dialog Is Forms.Form1 Then Return
+                                                              closer.Dispose()
+                                                              dialog.DialogResult = answer
+                                                          End Sub
+                                  Forms.Form1.ColorDialog1.Color = colour
+                                  Forms.Form1.Button2.PerformClick()
+                                  Assert.Equal(Drawing.Color.Red, Forms.floater.BackColor)
+                                  Assert.Equal(Drawing.Color.Red, learnr.My.Settings.bgcol)
+                              End Sub
+                   pick(Drawing.Color.Red, DialogResult.OK)
+                   pick(Drawing.Color.Blue, DialogResult.Cancel)
                End Sub)
     End Sub
 
