@@ -5,7 +5,7 @@ Public Class Form1
     ''' Zero-based index of the line in learnyfiles.txt that domulti uses next. Handlers that change
     ''' the source reset it to 0.
     ''' </summary>
-    Dim county2 As Integer = 0
+    Dim nextEntry As Integer = 0
 
     Private Sub Form1_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         My.Settings.settextbox1 = TextBox1.Text
@@ -115,7 +115,7 @@ Public Class Form1
             Dim co As Integer
             Using objReader
                 ' ReadLine is called once more than there are lines, for the final Nothing. For 3
-                ' lines, line ends at 4 and co is 3, so county2 wraps back to 0 when it reaches 3.
+                ' lines, line ends at 4 and co is 3, so nextEntry wraps back to 0 when it reaches 3.
                 line = 0
                 Do
                     y = objReader.ReadLine
@@ -125,8 +125,8 @@ Public Class Form1
 
                 co = line - 1
 
-                If county2 = co Then
-                    county2 = 0
+                If nextEntry = co Then
+                    nextEntry = 0
 
                 End If
             End Using
@@ -139,9 +139,9 @@ Public Class Form1
                 c = 0
                 Do
                     l = objReader2.ReadLine
-                    ' county2 advances even when the line is neither a web address nor a path, so
+                    ' nextEntry advances even when the line is neither a web address nor a path, so
                     ' such a line still uses up its turn.
-                    If c = county2 Then
+                    If c = nextEntry Then
 
                         If l.Contains("http") Or l.Contains("HTTP") Then
 
@@ -152,7 +152,7 @@ Public Class Form1
                         ElseIf Not l = "" And l.Contains(":\") Then
 
                             ' This assignment raises TextBox1_TextChanged, which stops Timer3 and
-                            ' resets county2; county2 is set from c below, so the list goes on.
+                            ' resets nextEntry; nextEntry is set from c below, so the list goes on.
                             TextBox1.Text = l
 
 
@@ -166,7 +166,7 @@ Public Class Form1
                             floater.setHeight = floater.setHeight * -1
 
                         End If
-                        county2 = c + 1
+                        nextEntry = c + 1
 
 
                         Exit Do
@@ -311,7 +311,7 @@ Public Class Form1
     Private Sub TextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox1.TextChanged
         ' Restarting the list and stopping Timer3 keeps a page loaded earlier from overwriting the
         ' new source.
-        county2 = 0
+        nextEntry = 0
         Timer3.Stop()
 
         Dim site As String = "http"
@@ -373,7 +373,7 @@ Public Class Form1
 
     Private Sub CheckBox3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox3.CheckedChanged
         ' Toggling this always restarts the list from its first line.
-        county2 = 0
+        nextEntry = 0
 
         If CheckBox3.Checked = True Then
             Call domulti()
