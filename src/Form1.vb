@@ -52,11 +52,9 @@ Public Class Form1
             Call domulti()
         Else
 
-            Dim site As String = "http"
-
             ' Any text containing "http" or "HTTP" anywhere counts as a web address. Timer2 polls
             ' until the page has loaded.
-            If TextBox1.Text.Contains(site) Or TextBox1.Text.Contains("HTTP") Then
+            If TextBox1.Text.Contains("http") Or TextBox1.Text.Contains("HTTP") Then
                 WebBrowser1.Navigate(TextBox1.Text)
 
                 Timer2.Start()
@@ -290,9 +288,8 @@ Public Class Form1
             If OpenFileDialog1.ShowDialog() <> DialogResult.OK Then
                 Exit Sub
             End If
-            Dim MYPATH As String = OpenFileDialog1.FileName
             ' This also raises TextBox1_TextChanged, so the file is read there and again below.
-            TextBox1.Text = MYPATH
+            TextBox1.Text = OpenFileDialog1.FileName
 
             Dim sText As String = _
                 My.Computer.FileSystem.ReadAllText _
@@ -314,9 +311,7 @@ Public Class Form1
         nextEntry = 0
         Timer3.Stop()
 
-        Dim site As String = "http"
-
-        If TextBox1.Text.Contains(site) Or TextBox1.Text.Contains("HTTP") Then
+        If TextBox1.Text.Contains("http") Or TextBox1.Text.Contains("HTTP") Then
             WebBrowser1.Navigate(TextBox1.Text)
 
             Timer2.Start()
